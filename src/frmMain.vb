@@ -7,7 +7,7 @@ Public Class frmMain
     Private Const Border As Integer = 10
     Private PerformanceConfig
     Private LogIn As frmLogIn
-    Private User As String
+    Friend User As String
     Private DateFormat As String
     Private ButtonForeColour As Color
     Private ButtonBackColour As Color

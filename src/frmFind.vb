@@ -120,6 +120,7 @@ Public Class frmFind
         Dim dt As DataTable = GetResults()
 
         If dt.Rows.Count = 1 Then
+            Timer1.Stop()
             Main.PopulateTabs(dt.Rows(0))
             Me.Close()
             Exit Sub

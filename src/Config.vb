@@ -5,12 +5,14 @@ Imports System.Windows.Forms
 
 Public Class Config
 
+    Private Shared generator As New System.Random
+
     ''' <summary>
     ''' Settings is late-bound, so each named item must hold a Color. Every call draws a fresh
     ''' shift, so two keys with the same base colour can still come out different.
     ''' </summary>
     Private Shared Function GetColour(ByVal Settings As Object, ByVal name As String) As Color
-        Dim colour As Color = Settings.Item(name) : Dim tolerance As Integer : Dim generator As New System.Random : Dim d As Integer : Dim r As Integer : Dim g As Integer : Dim b As Integer
+        Dim colour As Color = Settings.Item(name) : Dim tolerance As Integer : Dim d As Integer : Dim r As Integer : Dim g As Integer : Dim b As Integer
         tolerance = General.Default("Colour_Tolerance")
         ' Next excludes its upper bound, so the shift runs from -tolerance to tolerance-1. A zero
         ' setting gives no shift, and a negative one makes Next throw.

@@ -6,7 +6,7 @@ Public Class Data
     Public Shared Sub Read()
 
         'Read the XML...
-        Dim DataStream As New System.IO.FileStream(Application.StartupPath & "\Data.xml", FileMode.Open)
+        Dim DataStream As New System.IO.FileStream(Application.StartupPath & "\Data.xml", FileMode.Open, FileAccess.Read)
         DataSet = New DataSet
         Try
             DataSet.ReadXml(DataStream)

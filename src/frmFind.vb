@@ -215,6 +215,8 @@ Public Class frmFind
 
     Private Sub btnReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReset.Click
 
+        ' Cancels a search still counting down.
+        StopProgress("")
         Textbox_A1.Text = ""
         TextBox_A2.Text = ""
         TextBox_A3.Text = ""
@@ -276,13 +278,22 @@ Public Class frmFind
     Private Sub btnSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelect.Click
 
         ' With MultiSelect off and full-row selection, the first selected cell gives the chosen
-        ' row. An empty selection does nothing.
+        ' row, read through its bound item so a sorted grid opens the row shown. An empty
+        ' selection does nothing.
         For Each row As DataGridViewCell In DataGridView1.SelectedCells
-            Main.PopulateTabs(CType(DataGridView1.DataSource.Rows(row.RowIndex), DataRow))
+            Main.PopulateTabs(CType(DataGridView1.Rows(row.RowIndex).DataBoundItem, DataRowView).Row)
             Me.Close()
             Exit Sub
         Next
 
+    End Sub
+
+    ''' <summary>
+    ''' Closing the dialog cancels a pending search and releases the progress brush.
+    ''' </summary>
+    Private Sub frmFind_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Timer1.Stop()
+        ProgressBrush.Dispose()
     End Sub
 
     Private Sub DataGridView1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick

@@ -187,7 +187,8 @@ Public Class frmMain
                         ctrl = Me.TabPage1.Controls(Key)
                         ' Dates are shown in the configured date format rather than the culture
                         ' default.
-                        If col.DataType Is Type.GetType("System.DateTime") Then
+                        ' An empty date shows as an empty box.
+                        If col.DataType Is Type.GetType("System.DateTime") AndAlso Not IsDBNull(dr.Item(col.ColumnName)) Then
                             ctrl.Text() = CDate(dr.Item(col.ColumnName)).ToString(DateFormat)
                         Else
                             ctrl.Text() = dr.Item(col.ColumnName).ToString()
@@ -216,12 +217,13 @@ Public Class frmMain
             AddHandler Me.RadioButton2.CheckedChanged, AddressOf Me.Control_Changed
         End If
 
-        Dim n As Integer = Asc(dr.Item("Postcode").ToString().Substring(0, 1))
+        Dim postcode As String = dr.Item("Postcode").ToString()
+        Dim n As Integer = If(postcode = "", 0, Asc(postcode.Substring(0, 1)))
         ' Checked exactly when the first character code of the postcode is even. For "B" (66),
         ' 66/2 = 33 and 2*33 = 66, so it is checked. For "A" (65), 32.5 rounds to 32 under
-        ' banker's rounding, and 64 <> 65, so it is not. An empty or missing postcode makes
-        ' Substring throw.
-        Me.CheckBox1.Checked() = (2 * CInt(n / 2)) = n
+        ' banker's rounding, and 64 <> 65, so it is not. An empty or missing postcode leaves it
+        ' unchecked.
+        Me.CheckBox1.Checked() = postcode <> "" AndAlso (2 * CInt(n / 2)) = n
         AddHandler Me.CheckBox1.CheckedChanged, AddressOf Me.Control_Changed
 
         ' Needed because clearing the tab beforehand fires handlers attached by earlier populates.
@@ -241,6 +243,7 @@ Public Class frmMain
         Me.TextBox9.Text() = ""
         Me.TextBox10.Text() = ""
         Me.TextBox11.Text() = ""
+        Me.CheckBox1.Checked() = False
     End Sub
 #End Region
 
@@ -315,9 +318,8 @@ Public Class frmMain
         Dim Max As Integer = 200
         Dim NotesCount As Integer = Data.CountNotes()
 
-        ' Needs at least Max (200) notes. With fewer, the upper bound drops below zero and
-        ' Rand.Next throws.
-        Dim StartFrom As Integer = Rand.Next(0, NotesCount - Max)
+        ' With fewer than Max (200) notes, every note is shown from the first.
+        Dim StartFrom As Integer = Rand.Next(0, Math.Max(0, NotesCount - Max))
         ' Fetches every note after StartFrom, not just Max of them.
         Dim dt As DataTable = Data.GetNotes("ID>" & StartFrom)
 
@@ -334,8 +336,8 @@ Public Class frmMain
             If ThisNote = "" Then
                 ' new note
                 ThisNote = dr.Item("Text").ToString()
-                ThisAgent = dr.Item("Player").ToString()
-            ElseIf ThisAgent = dr.Item("Player").ToString() Then
+                ThisAgent = dr.Item("Player").ToString().Trim()
+            ElseIf ThisAgent = dr.Item("Player").ToString().Trim() Then
                 ' same agent
                 ThisNote = ThisNote & vbNewLine & dr.Item("Text").ToString()
             Else
@@ -354,7 +356,9 @@ Public Class frmMain
             End If
         Next
 
-        ' add the last note
+        ' add the last note, with its own type and an older date
+        ThisType = NoteTypes(Rand.Next(0, 3))
+        d = d.AddDays(Rand.Next(-7, 0))
         Me.DataGridView1.Rows.Add(ThisAgent, d.ToString(DateFormat), ThisNote, ThisType, Nothing)
 
         Me.DataGridView1.Visible() = True
@@ -471,10 +475,11 @@ Public Class frmMain
                 ' the timer after this method has already cleared the tab.
                 Me.btnSave.PerformClick()
             End If
-            Me.SaveChanges = False
         End If
         Me.ClearDetailsTab()
         Me.ClearNotesTab()
+        ' Clearing fires the change handlers, so the flag is reset after it.
+        Me.SaveChanges = False
         Me.SetDetailsTabEditMode(False)
         Me.SetButton(Me.btnClose, False)
         Me.SetButton(Me.btnSave, False)
@@ -488,10 +493,11 @@ Public Class frmMain
             If MsgBox("Save Changes?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 Me.btnSave.PerformClick()
             End If
-            Me.SaveChanges = False
         End If
         Me.ClearDetailsTab()
         Me.ClearNotesTab()
+        ' Clearing fires the change handlers, so the flag is reset after it.
+        Me.SaveChanges = False
         Me.SetDetailsTabEditMode(True)
         Me.SetButton(Me.btnSave, True)
         Me.SetButton(Me.btnClose, True)
@@ -526,7 +532,8 @@ Public Class frmMain
             ' Blocks the UI thread, so the form does not respond between animation frames.
             Thread.Sleep(Me.Timer1.Interval())
         Else
-            Me.SetDetailsTabEditMode(True)
+            ' A save that ends after Close leaves the cleared tab locked.
+            Me.SetDetailsTabEditMode(Me.btnLock.Image Is Me.pbUnlocked.Image)
             Me.pbProgress.Visible() = False
             Me.Timer1.Stop()
             Me.Cursor() = Cursors.Default

@@ -19,6 +19,16 @@ Public Class FindTests
     <Fact>
     Public Sub OneMatchFillsTheMainWindow()
         Dim main As frmMain = LogInAs("alice")
+        ' Closing the dialog during the countdown cancels the search.
+        OnDialog(Of frmFind)(AddressOf main.btnFind.PerformClick,
+            Sub(find)
+                find.TextBox_A2.Text = "Patel"
+                find.btnFind.PerformClick()
+            End Sub)
+        Dim closed As Date = Date.Now.AddMilliseconds(500)
+        WaitFor(Function() Date.Now > closed)
+        Assert.Equal("", main.Textbox_1.Text)
+
         Search(main, "", "Patel", "", Sub(find) Assert.False(find.Visible))
         Assert.Equal("A1005", main.Textbox_1.Text)
         ' The closed dialog must not fill the window again over the user's edits.
@@ -36,12 +46,14 @@ Public Class FindTests
                 Assert.Equal("Multiple matching records found", find.lblMessage.Text)
                 Assert.Equal(3, find.DataGridView1.Rows.Count)
                 Assert.Equal({"Account ID", "Last Name", "First Name"}, find.DataGridView1.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.Name))
+                ' Sorted by first name, the second row is Peter, not the table's second row.
+                find.DataGridView1.Sort(find.DataGridView1.Columns("First Name"), ComponentModel.ListSortDirection.Ascending)
                 find.DataGridView1.ClearSelection()
                 find.DataGridView1.Rows(1).Selected = True
                 find.btnSelect.PerformClick()
                 Assert.False(find.Visible)
             End Sub)
-        Assert.Equal("Sarah", main.Textbox_3.Text)
+        Assert.Equal("Peter", main.Textbox_3.Text)
     End Sub
 
     <Fact>
@@ -56,6 +68,16 @@ Public Class FindTests
                 find.btnFind.PerformClick()
                 Assert.Equal("Please enter a search parameter", find.lblMessage.Text)
                 Assert.True(find.lblMessage.Visible)
+
+                ' Reset during the countdown cancels the search.
+                find.TextBox_A2.Text = "Smith"
+                find.btnFind.PerformClick()
+                find.btnReset.PerformClick()
+                Dim until As Date = Date.Now.AddMilliseconds(500)
+                WaitFor(Function() Date.Now > until)
+                Assert.True(find.Visible)
+                Assert.False(find.lblMessage.Visible)
+                Assert.Equal(Cursors.Default, find.Cursor)
             End Sub)
         Assert.Equal("", main.Textbox_1.Text)
     End Sub

@@ -23,6 +23,15 @@ Public Class LogInTests
     End Sub
 
     <Fact>
+    Public Sub StartReadsADataFileThatCannotBeWritten()
+        NewLogIn().Dispose()
+        Using reader As New IO.FileStream(IO.Path.Combine(Application.StartupPath, "Data.xml"), IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read)
+            NewLogIn()
+            Assert.Equal(216, Data.CountNotes())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub LogInOpensTheMainWindowTitledWithTheUser()
         Dim main As frmMain = LogInAs("alice")
         Assert.EndsWith(" - alice - " & Today.ToString(General.Default.Date_Format), main.Text)

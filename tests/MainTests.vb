@@ -39,6 +39,42 @@ Public Class MainTests
     End Sub
 
     <Fact>
+    Public Sub ARecordWithoutPostcodeOrBirthDateIsShownUnverified()
+        General.Default.Table_Name = "Client"
+        Try
+            Dim main As frmMain = LogInAs("alice")
+            main.PopulateTabs(Record("Patel"))
+            Dim row As DataRow = Record("Patel")
+            row("Postcode") = DBNull.Value
+            row("DOB") = DBNull.Value
+            main.PopulateTabs(row)
+            Assert.Equal({"C2005", "", ""}, {main.Textbox_1.Text, main.Textbox_4.Text, main.TextBox11.Text})
+            Assert.False(main.CheckBox1.Checked)
+        Finally
+            General.Default.Table_Name = "Account"
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub NotesShowWhenThereAreFewerThan200()
+        Dim shipped As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data.xml")
+        Dim data As New DataSet
+        data.ReadXml(shipped)
+        For Each row As DataRow In data.Tables("Shakespeare").Select("ID > 50")
+            row.Delete()
+        Next
+        NewLogIn().Dispose()
+        data.WriteXml(IO.Path.Combine(Application.StartupPath, "Data.xml"), XmlWriteMode.WriteSchema)
+        Try
+            Dim main As frmMain = LogInAs("alice")
+            main.PopulateTabs(Record("Patel"))
+            Assert.Equal("Hartley", main.DataGridView1.Rows(0).Cells("Agent").Value)
+        Finally
+            IO.File.Copy(shipped, IO.Path.Combine(Application.StartupPath, "Data.xml"), True)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub LockSaveCloseAndNew()
         Dim main As frmMain = LogInAs("alice")
         main.PopulateTabs(Record("Patel"))
@@ -63,6 +99,7 @@ Public Class MainTests
         Assert.Equal("", main.Textbox_1.Text)
         Assert.Equal(0, main.DataGridView1.Rows.Count)
         Assert.False(main.btnClose.Enabled)
+        Assert.False(main.CheckBox1.Checked)
 
         main.PopulateTabs(Record("Patel"))
         main.btnNew.PerformClick()
@@ -70,6 +107,7 @@ Public Class MainTests
         Assert.True(main.Textbox_1.Enabled)
         Assert.True(main.btnSave.Enabled)
         Assert.Same(main.pbUnlocked.Image, main.btnLock.Image)
+        Assert.False(main.CheckBox1.Checked)
     End Sub
 
     <Fact>

@@ -108,7 +108,7 @@ Public Class frmMain
         Me.SetButton(Me.btnAdd, True)
         ' Shares the pbLocked image instance so the reference test in btnLock_Click sees the tab
         ' as locked.
-        Me.btnLock.Image() = Me.pbLocked.Image()
+        Me.btnLock.Image = Me.pbLocked.Image
     End Sub
 #End Region
 
@@ -119,18 +119,18 @@ Public Class frmMain
             Me.RandomiseButtons()
         End If
 
-        Dim bmp As Bitmap = CType(Me.pbLocked.Image(), Bitmap)
+        Dim bmp As Bitmap = CType(Me.pbLocked.Image, Bitmap)
         ' Changes the bitmap in place so white pixels become transparent. The resource must be a
         ' Bitmap or the cast throws.
         bmp.MakeTransparent(Color.White)
-        Me.pbLocked.Image() = bmp
+        Me.pbLocked.Image = bmp
 
-        bmp = CType(Me.pbUnlocked.Image(), Bitmap)
+        bmp = CType(Me.pbUnlocked.Image, Bitmap)
         bmp.MakeTransparent(Color.White)
-        Me.pbUnlocked.Image() = bmp
+        Me.pbUnlocked.Image = bmp
 
         ' Stacks the frame holder on the progress icon's position.
-        Me.pbProgress1.Location() = Me.pbProgress.Location()
+        Me.pbProgress1.Location = Me.pbProgress.Location
 
         Dim Labels As String()
         Dim TableName As String = CStr(General.Default("Table_Name"))
@@ -145,7 +145,7 @@ Public Class frmMain
                 Labels = New String(5) {"Patient ID", "NHS Number", "Last Name", "First Name", "Title", "Gender"}
         End Select
 
-        Me.TabPage1.Text() = TableName
+        Me.TabPage1.Text = TableName
 
         Dim i As Integer = 0
         Dim Key As String = ""
@@ -153,23 +153,23 @@ Public Class frmMain
             i += 1
             Key = "Label_" & i.ToString()
             If Me.TabPage1.Controls.ContainsKey(Key) Then
-                Me.TabPage1.Controls.Item(Key).Text() = str
+                Me.TabPage1.Controls.Item(Key).Text = str
             End If
         Next
 
         Dim sc As Specialized.StringCollection = DirectCast(General.Default("Titles"), Specialized.StringCollection)
         Dim enumerator As Specialized.StringEnumerator = sc.GetEnumerator()
         While enumerator.MoveNext()
-            Dim title As String = enumerator.Current()
+            Dim title As String = enumerator.Current
             Me.ComboBox_5.Items.Add(title)
         End While
 
-        Me.ComboBox_5.AutoCompleteSource() = AutoCompleteSource.ListItems
-        Me.ComboBox_5.AutoCompleteMode() = AutoCompleteMode.Append
+        Me.ComboBox_5.AutoCompleteSource = AutoCompleteSource.ListItems
+        Me.ComboBox_5.AutoCompleteMode = AutoCompleteMode.Append
     End Sub
 
     Private Sub PopulateDetailsTab(ByVal dr As DataRow)
-        Dim dt As DataTable = dr.Table()
+        Dim dt As DataTable = dr.Table
         Dim Key As String = ""
         Dim fld As Integer = 0
 
@@ -181,7 +181,7 @@ Public Class frmMain
                     ' Label_3 maps to Textbox_3. ContainsKey matches names case-insensitively, so
                     ' Label7 finds TextBox7 and Combobox_5 finds ComboBox_5. Labels with no
                     ' matching box, such as Gender, are skipped here.
-                    Key = lbl.Name().Replace("Label", "Textbox")
+                    Key = lbl.Name.Replace("Label", "Textbox")
                     ' check for textbox
                     If Me.TabPage1.Controls.ContainsKey(Key) Then
                         ctrl = Me.TabPage1.Controls(Key)
@@ -189,19 +189,19 @@ Public Class frmMain
                         ' default.
                         ' An empty date shows as an empty box.
                         If col.DataType Is Type.GetType("System.DateTime") AndAlso Not IsDBNull(dr.Item(col.ColumnName)) Then
-                            ctrl.Text() = CDate(dr.Item(col.ColumnName)).ToString(DateFormat)
+                            ctrl.Text = CDate(dr.Item(col.ColumnName)).ToString(DateFormat)
                         Else
-                            ctrl.Text() = dr.Item(col.ColumnName).ToString()
+                            ctrl.Text = dr.Item(col.ColumnName).ToString()
                         End If
                         ' Attached after the value is set so loading does not flag a change. Each
                         ' populate adds another handler, which only ever sets the flag.
                         AddHandler ctrl.TextChanged, AddressOf Me.Control_Changed
                     Else
                         ' check for combobox
-                        Key = lbl.Name().Replace("Label", "Combobox")
+                        Key = lbl.Name.Replace("Label", "Combobox")
                         If Me.TabPage1.Controls.ContainsKey(Key) Then
                             ctrl = Me.TabPage1.Controls(Key)
-                            ctrl.Text() = dr.Item(col.ColumnName).ToString()
+                            ctrl.Text = dr.Item(col.ColumnName).ToString()
                             AddHandler ctrl.TextChanged, AddressOf Me.Control_Changed
                         End If
                     End If
@@ -211,8 +211,8 @@ Public Class frmMain
 
         If dt.Columns.Contains("Gender") = True Then
             ' Any gender not starting with m or f leaves both buttons unchecked.
-            Me.RadioButton1.Checked() = dr.Item("Gender").ToString().ToLower().StartsWith("m")
-            Me.RadioButton2.Checked() = dr.Item("Gender").ToString().ToLower().StartsWith("f")
+            Me.RadioButton1.Checked = dr.Item("Gender").ToString().ToLower().StartsWith("m")
+            Me.RadioButton2.Checked = dr.Item("Gender").ToString().ToLower().StartsWith("f")
             AddHandler Me.RadioButton1.CheckedChanged, AddressOf Me.Control_Changed
             AddHandler Me.RadioButton2.CheckedChanged, AddressOf Me.Control_Changed
         End If
@@ -223,7 +223,7 @@ Public Class frmMain
         ' 66/2 = 33 and 2*33 = 66, so it is checked. For "A" (65), 32.5 rounds to 32 under
         ' banker's rounding, and 64 <> 65, so it is not. An empty or missing postcode leaves it
         ' unchecked.
-        Me.CheckBox1.Checked() = postcode <> "" AndAlso (2 * CInt(n / 2)) = n
+        Me.CheckBox1.Checked = postcode <> "" AndAlso (2 * CInt(n / 2)) = n
         AddHandler Me.CheckBox1.CheckedChanged, AddressOf Me.Control_Changed
 
         ' Needed because clearing the tab beforehand fires handlers attached by earlier populates.
@@ -231,19 +231,19 @@ Public Class frmMain
     End Sub
 
     Private Sub ClearDetailsTab()
-        Me.Textbox_1.Text() = ""
-        Me.Textbox_2.Text() = ""
-        Me.Textbox_3.Text() = ""
-        Me.Textbox_4.Text() = ""
-        Me.ComboBox_5.Text() = ""
-        Me.RadioButton1.Checked() = False
-        Me.RadioButton2.Checked() = False
-        Me.TextBox7.Text() = ""
-        Me.TextBox8.Text() = ""
-        Me.TextBox9.Text() = ""
-        Me.TextBox10.Text() = ""
-        Me.TextBox11.Text() = ""
-        Me.CheckBox1.Checked() = False
+        Me.Textbox_1.Text = ""
+        Me.Textbox_2.Text = ""
+        Me.Textbox_3.Text = ""
+        Me.Textbox_4.Text = ""
+        Me.ComboBox_5.Text = ""
+        Me.RadioButton1.Checked = False
+        Me.RadioButton2.Checked = False
+        Me.TextBox7.Text = ""
+        Me.TextBox8.Text = ""
+        Me.TextBox9.Text = ""
+        Me.TextBox10.Text = ""
+        Me.TextBox11.Text = ""
+        Me.CheckBox1.Checked = False
     End Sub
 #End Region
 
@@ -252,29 +252,29 @@ Public Class frmMain
 
         ' Add columns
         Dim col As New DataGridViewTextBoxColumn()
-        col.Name() = "Agent"
-        col.HeaderText() = col.Name()
+        col.Name = "Agent"
+        col.HeaderText = col.Name
         Me.DataGridView1.Columns.Add(col)
 
         col = New DataGridViewTextBoxColumn()
-        col.Name() = "Date"
-        col.HeaderText() = col.Name()
+        col.Name = "Date"
+        col.HeaderText = col.Name
         Me.DataGridView1.Columns.Add(col)
 
         col = New DataGridViewTextBoxColumn()
-        col.Name() = "Note"
-        col.HeaderText() = col.Name()
+        col.Name = "Note"
+        col.HeaderText = col.Name
         Me.DataGridView1.Columns.Add(col)
 
         col = New DataGridViewTextBoxColumn()
-        col.Name() = "Hidden"
-        col.HeaderText() = col.Name()
+        col.Name = "Hidden"
+        col.HeaderText = col.Name
         col.Visible = False
         Me.DataGridView1.Columns.Add(col)
 
         Dim ty As New DataGridViewImageColumn()
-        ty.Name() = "Type"
-        ty.HeaderText() = ty.Name()
+        ty.Name = "Type"
+        ty.HeaderText = ty.Name
         ' Without this an empty image cell would paint the default missing-image glyph.
         ty.DefaultCellStyle.NullValue = Nothing
         Me.DataGridView1.Columns.Add(ty)
@@ -283,35 +283,35 @@ Public Class frmMain
         ' Each set of weights sums to 100. Larger fonts widen Agent and Date at the expense of
         ' Note.
         If f.Size > 13 Then
-            Me.DataGridView1.Columns.Item("Agent").FillWeight() = 30
-            Me.DataGridView1.Columns.Item("Date").FillWeight() = 20
-            Me.DataGridView1.Columns.Item("Note").FillWeight() = 42
-            Me.DataGridView1.Columns.Item("Type").FillWeight() = 8
+            Me.DataGridView1.Columns.Item("Agent").FillWeight = 30
+            Me.DataGridView1.Columns.Item("Date").FillWeight = 20
+            Me.DataGridView1.Columns.Item("Note").FillWeight = 42
+            Me.DataGridView1.Columns.Item("Type").FillWeight = 8
         ElseIf f.Size > 11 Then
-            Me.DataGridView1.Columns.Item("Agent").FillWeight() = 25
-            Me.DataGridView1.Columns.Item("Date").FillWeight() = 15
-            Me.DataGridView1.Columns.Item("Note").FillWeight() = 52
-            Me.DataGridView1.Columns.Item("Type").FillWeight() = 8
+            Me.DataGridView1.Columns.Item("Agent").FillWeight = 25
+            Me.DataGridView1.Columns.Item("Date").FillWeight = 15
+            Me.DataGridView1.Columns.Item("Note").FillWeight = 52
+            Me.DataGridView1.Columns.Item("Type").FillWeight = 8
         Else
-            Me.DataGridView1.Columns.Item("Agent").FillWeight() = 20
-            Me.DataGridView1.Columns.Item("Date").FillWeight() = 15
-            Me.DataGridView1.Columns.Item("Note").FillWeight() = 57
-            Me.DataGridView1.Columns.Item("Type").FillWeight() = 8
+            Me.DataGridView1.Columns.Item("Agent").FillWeight = 20
+            Me.DataGridView1.Columns.Item("Date").FillWeight = 15
+            Me.DataGridView1.Columns.Item("Note").FillWeight = 57
+            Me.DataGridView1.Columns.Item("Type").FillWeight = 8
         End If
 
         ' Unwrapped text keeps every row one line high. Wrapping lets rows grow with the displayed
         ' text.
         If Main.Default("Table_Fix_Row_Height") Then
-            Me.DataGridView1.DefaultCellStyle.WrapMode() = DataGridViewTriState.[False]
+            Me.DataGridView1.DefaultCellStyle.WrapMode = DataGridViewTriState.[False]
         Else
-            Me.DataGridView1.DefaultCellStyle.WrapMode() = DataGridViewTriState.[True]
+            Me.DataGridView1.DefaultCellStyle.WrapMode = DataGridViewTriState.[True]
         End If
 
-        Me.DataGridView1.AutoSizeRowsMode() = DataGridViewAutoSizeRowsMode.DisplayedCellsExceptHeaders
+        Me.DataGridView1.AutoSizeRowsMode = DataGridViewAutoSizeRowsMode.DisplayedCellsExceptHeaders
 
         ' Kept hidden until notes are loaded.
-        Me.DataGridView1.Visible() = False
-        Me.TabPage2.Text() = "Notes"
+        Me.DataGridView1.Visible = False
+        Me.TabPage2.Text = "Notes"
     End Sub
 
     Private Sub PopulateNotesTab()
@@ -361,22 +361,22 @@ Public Class frmMain
         d = d.AddDays(Rand.Next(-7, 0))
         Me.DataGridView1.Rows.Add(ThisAgent, d.ToString(DateFormat), ThisNote, ThisType, Nothing)
 
-        Me.DataGridView1.Visible() = True
+        Me.DataGridView1.Visible = True
 
     End Sub
 
     Public Sub PopulateNotesTab(ByVal name As String, ByVal note As String, ByVal type As String)
         ' New notes go on top with today's date, and the type is stored in the hidden column.
         Me.DataGridView1.Rows.Insert(0, name, Date.Today.ToString(DateFormat), note, type, Nothing)
-        Me.DataGridView1.Rows(0).Selected() = True
+        Me.DataGridView1.Rows(0).Selected = True
         ' Scrolls so the inserted row is in view.
-        Me.DataGridView1.FirstDisplayedScrollingRowIndex() = Me.DataGridView1.SelectedRows.Item(0).Index()
-        Me.DataGridView1.Visible() = True
+        Me.DataGridView1.FirstDisplayedScrollingRowIndex = Me.DataGridView1.SelectedRows.Item(0).Index
+        Me.DataGridView1.Visible = True
         Me.SaveChanges = True
     End Sub
 
     Private Sub ClearNotesTab()
-        Me.DataGridView1.Visible() = False
+        Me.DataGridView1.Visible = False
         ' Hidden first so the grid does not repaint for every removed row.
         Me.DataGridView1.Rows.Clear()
     End Sub
@@ -393,11 +393,11 @@ Public Class frmMain
                 Dim value As Object = dgv.Item("Hidden", e.RowIndex).Value
                 ' Any other value, including an empty type, falls through to the information icon.
                 If value.ToString() = "Action" Then
-                    cell.Value() = New Bitmap(Me.pbAction.Image())
+                    cell.Value = New Bitmap(Me.pbAction.Image)
                 ElseIf value.ToString() = "Warning" Then
-                    cell.Value() = New Bitmap(Me.pbWarning.Image())
+                    cell.Value = New Bitmap(Me.pbWarning.Image)
                 Else
-                    cell.Value() = New Bitmap(Me.pbInfo.Image())
+                    cell.Value = New Bitmap(Me.pbInfo.Image)
                 End If
             End If
         End If
@@ -410,10 +410,10 @@ Public Class frmMain
         Dim type As String
         ' Only the first selected cell opens a dialog. Full-row selection means all selected cells
         ' share a row.
-        For Each cell As DataGridViewCell In Me.DataGridView1.SelectedCells()
-            agent = Me.DataGridView1.Rows.Item(cell.RowIndex()).Cells.Item("Agent").Value.ToString()
-            type = Me.DataGridView1.Rows.Item(cell.RowIndex()).Cells.Item("Hidden").Value.ToString()
-            noteText = Me.DataGridView1.Rows.Item(cell.RowIndex()).Cells.Item("Note").Value.ToString()
+        For Each cell As DataGridViewCell In Me.DataGridView1.SelectedCells
+            agent = Me.DataGridView1.Rows.Item(cell.RowIndex).Cells.Item("Agent").Value.ToString()
+            type = Me.DataGridView1.Rows.Item(cell.RowIndex).Cells.Item("Hidden").Value.ToString()
+            noteText = Me.DataGridView1.Rows.Item(cell.RowIndex).Cells.Item("Note").Value.ToString()
             NotesForm = New frmNote(Me, agent, type, noteText)
             NotesForm.ShowDialog()
             Exit For
@@ -447,17 +447,17 @@ Public Class frmMain
         If Enabled = True Then
             ' Image-only buttons such as btnAdd and btnLock keep their colours and only change
             ' Enabled.
-            If b.Text() <> "" Then
-                b.ForeColor() = Me.ButtonForeColour
-                b.BackColor() = Me.ButtonBackColour
+            If b.Text <> "" Then
+                b.ForeColor = Me.ButtonForeColour
+                b.BackColor = Me.ButtonBackColour
             End If
-            b.Enabled() = True
+            b.Enabled = True
         Else
-            If b.Text() <> "" Then
-                b.ForeColor() = Me.DisabledButtonForeColour
-                b.BackColor() = Me.DisabledButtonBackColour
+            If b.Text <> "" Then
+                b.ForeColor = Me.DisabledButtonForeColour
+                b.BackColor = Me.DisabledButtonBackColour
             End If
-            b.Enabled() = False
+            b.Enabled = False
         End If
         ' Repaints at once so the new colours show before any blocking work that follows.
         b.Refresh()
@@ -484,8 +484,8 @@ Public Class frmMain
         Me.SetButton(Me.btnClose, False)
         Me.SetButton(Me.btnSave, False)
         Me.SetButton(Me.btnAdd, False)
-        Me.btnLock.Image() = Me.pbLocked.Image()
-        Me.TabControl1.SelectedIndex() = 0
+        Me.btnLock.Image = Me.pbLocked.Image
+        Me.TabControl1.SelectedIndex = 0
     End Sub
 
     Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.Click
@@ -502,41 +502,41 @@ Public Class frmMain
         Me.SetButton(Me.btnSave, True)
         Me.SetButton(Me.btnClose, True)
         Me.SetButton(Me.btnAdd, True)
-        Me.btnLock.Image() = Me.pbUnlocked.Image()
-        Me.TabControl1.SelectedIndex() = 0
+        Me.btnLock.Image = Me.pbUnlocked.Image
+        Me.TabControl1.SelectedIndex = 0
         Me.Textbox_1.Focus()
     End Sub
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
-        Me.Cursor() = Cursors.WaitCursor
+        Me.Cursor = Cursors.WaitCursor
         Me.SetDetailsTabEditMode(False)
         Me.Ticks = 0
         ' Counted in milliseconds. With bounds 500 and 2000 a draw of 1230 gives 13 animation
         ' ticks, each about 100 ms of timer wait plus 100 ms of sleep.
         Me.MaxTicks = Me.Rand.Next(Me.ThrottleMin, Me.ThrottleMax)
-        Me.pbProgress.Visible() = True
+        Me.pbProgress.Visible = True
         Me.Timer1.Start()
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         If Me.Ticks < Me.MaxTicks Then
-            Me.Ticks += Me.Timer1.Interval()
+            Me.Ticks += Me.Timer1.Interval
             ' Alternates the two frames. The first tick always shows pbProgress1 because the
             ' designer image is neither frame.
-            If Me.pbProgress.Image() Is Me.pbProgress1.Image() Then
-                Me.pbProgress.Image() = Me.pbProgress2.Image()
+            If Me.pbProgress.Image Is Me.pbProgress1.Image Then
+                Me.pbProgress.Image = Me.pbProgress2.Image
             Else
-                Me.pbProgress.Image() = Me.pbProgress1.Image()
+                Me.pbProgress.Image = Me.pbProgress1.Image
             End If
             Me.pbProgress.Refresh()
             ' Blocks the UI thread, so the form does not respond between animation frames.
-            Thread.Sleep(Me.Timer1.Interval())
+            Thread.Sleep(Me.Timer1.Interval)
         Else
             ' A save that ends after Close leaves the cleared tab locked.
             Me.SetDetailsTabEditMode(Me.btnLock.Image Is Me.pbUnlocked.Image)
-            Me.pbProgress.Visible() = False
+            Me.pbProgress.Visible = False
             Me.Timer1.Stop()
-            Me.Cursor() = Cursors.Default
+            Me.Cursor = Cursors.Default
             ' A finished save clears the pending-change flag.
             Me.SaveChanges = False
         End If
@@ -561,12 +561,12 @@ Public Class frmMain
         ' Compares by reference, so the lock image must always be assigned from pbLocked or
         ' pbUnlocked itself and never from a copy.
         If Me.btnLock.Image Is Me.pbLocked.Image Then
-            Me.btnLock.Image() = Me.pbUnlocked.Image()
+            Me.btnLock.Image = Me.pbUnlocked.Image
             Me.SetButton(Me.btnSave, True)
             Me.SetDetailsTabEditMode(True)
             Me.Textbox_1.Focus()
         Else
-            Me.btnLock.Image() = Me.pbLocked.Image()
+            Me.btnLock.Image = Me.pbLocked.Image
             Me.SetDetailsTabEditMode(False)
         End If
     End Sub

@@ -43,10 +43,10 @@ Public Class frmMain
         ' range. For example, Throttle_Min 0 and Throttle_Max 50 give a ThrottleMax of 100.
         Me.ThrottleMax = Math.Max(Me.ThrottleMin + Me.Timer1.Interval, Main.Default("Throttle_Max"))
 
-        Me.ButtonForeColour = CType(Main.Default("Button_Foreground"), Color)
-        Me.ButtonBackColour = CType(Main.Default("Button_Background"), Color)
-        Me.DisabledButtonForeColour = CType(Main.Default("Disabled_Button_Foreground"), Color)
-        Me.DisabledButtonBackColour = CType(Main.Default("Disabled_Button_Background"), Color)
+        Me.ButtonForeColour = Main.Default("Button_Foreground")
+        Me.ButtonBackColour = Main.Default("Button_Background")
+        Me.DisabledButtonForeColour = Main.Default("Disabled_Button_Foreground")
+        Me.DisabledButtonBackColour = Main.Default("Disabled_Button_Background")
 
         Me.PrepareDetailsTab()
         Me.PrepareNotesTab()
@@ -157,12 +157,9 @@ Public Class frmMain
             End If
         Next
 
-        Dim sc As Specialized.StringCollection = DirectCast(General.Default("Titles"), Specialized.StringCollection)
-        Dim enumerator As Specialized.StringEnumerator = sc.GetEnumerator()
-        While enumerator.MoveNext()
-            Dim title As String = enumerator.Current
+        For Each title As String In DirectCast(General.Default("Titles"), Specialized.StringCollection)
             Me.ComboBox_5.Items.Add(title)
-        End While
+        Next
 
         Me.ComboBox_5.AutoCompleteSource = AutoCompleteSource.ListItems
         Me.ComboBox_5.AutoCompleteMode = AutoCompleteMode.Append
@@ -279,7 +276,7 @@ Public Class frmMain
         ty.DefaultCellStyle.NullValue = Nothing
         Me.DataGridView1.Columns.Add(ty)
 
-        Dim f As Font = CType(Main.Default("Font"), Font)
+        Dim f As Font = Main.Default("Font")
         ' Each set of weights sums to 100. Larger fonts widen Agent and Date at the expense of
         ' Note.
         If f.Size > 13 Then
@@ -329,7 +326,6 @@ Public Class frmMain
         Dim NoteTypes As String() = {"Information", "Action", "Warning"}
 
         Dim d As Date = Date.Today
-        Dim r As Integer = 0
         For Each dr As DataRow In dt.Rows
             ' Consecutive rows from the same Player merge into one note. A row is only emitted
             ' when the Player changes.
@@ -342,11 +338,10 @@ Public Class frmMain
                 ThisNote = ThisNote & vbNewLine & dr.Item("Text").ToString()
             Else
                 ' new note
-                ThisType = NoteTypes(Rand.Next(0, 3))
+                ThisType = NoteTypes(Rand.Next(0, NoteTypes.Length))
                 ' Gives -7 to -1, so each note is 1 to 7 days older than the one before. Starting
                 ' today, rolls of -3 and -5 date the first two notes 3 and 8 days ago.
-                r = Rand.Next(-7, 0)
-                d = d.AddDays(r)
+                d = d.AddDays(Rand.Next(-7, 0))
                 ' Arguments follow column order Agent, Date, Note, Hidden, Type. The note type
                 ' goes into the hidden column and the image cell stays empty until CellFormatting
                 ' fills it.
@@ -357,7 +352,7 @@ Public Class frmMain
         Next
 
         ' add the last note, with its own type and an older date
-        ThisType = NoteTypes(Rand.Next(0, 3))
+        ThisType = NoteTypes(Rand.Next(0, NoteTypes.Length))
         d = d.AddDays(Rand.Next(-7, 0))
         Me.DataGridView1.Rows.Add(ThisAgent, d.ToString(DateFormat), ThisNote, ThisType, Nothing)
 

@@ -12,16 +12,16 @@ Public Class Config
     ''' shift, so two keys with the same base colour can still come out different.
     ''' </summary>
     Private Shared Function GetColour(ByVal Settings As Object, ByVal name As String) As Color
-        Dim colour As Color = Settings.Item(name) : Dim tolerance As Integer : Dim d As Integer : Dim r As Integer : Dim g As Integer : Dim b As Integer
+        Dim colour As Color = Settings.Item(name) : Dim tolerance As Integer : Dim r As Integer : Dim g As Integer : Dim b As Integer
         tolerance = General.Default("Colour_Tolerance")
         ' Next excludes its upper bound, so the shift runs from -tolerance to tolerance-1. A zero
         ' setting gives no shift, and a negative one makes Next throw.
         tolerance = generator.Next(-1 * tolerance, tolerance)
         ' One shift is applied to all three channels and each is clamped to 0..255. For example,
         ' R=250 with a shift of +10 gives 255.
-        d = Math.Min(Math.Max(0, colour.R + tolerance), 255) : r = d
-        d = Math.Min(Math.Max(0, colour.G + tolerance), 255) : g = d
-        d = Math.Min(Math.Max(0, colour.B + tolerance), 255) : b = d
+        r = Math.Min(Math.Max(0, colour.R + tolerance), 255)
+        g = Math.Min(Math.Max(0, colour.G + tolerance), 255)
+        b = Math.Min(Math.Max(0, colour.B + tolerance), 255)
         Return Color.FromArgb(r, g, b)
     End Function
 
@@ -32,34 +32,32 @@ Public Class Config
     Public Shared Sub ApplySettings(ByVal frm As Form, ByVal Settings As Object)
 
         'Variables
-        Dim c, t, e As Integer : Dim tolerance As Integer : Dim generator As New System.Random : Dim font As Font : Dim controlList As List(Of Control)
+        Dim labelHeight, buttonHeight, boxHeight As Integer : Dim tolerance As Integer : Dim generator As New System.Random : Dim font As Font : Dim controlList As List(Of Control)
 
         'Iterate form top/left/width/height...
         tolerance = General.Default("Window_Position_Tolerance")
         tolerance = generator.Next(-1 * tolerance, tolerance)
         ' Size only ever grows, by 0 up to the setting minus one, while Top and Left move by the
         ' same signed amount.
-        Dim tolerance2 As Integer : tolerance2 = General.Default("Window_Size_Tolerance") : tolerance2 = generator.Next(0, tolerance2)
-        frm.Top += tolerance : frm.Left += tolerance : frm.Width += tolerance2 : frm.Height += tolerance2
+        Dim sizeTolerance As Integer : sizeTolerance = General.Default("Window_Size_Tolerance") : sizeTolerance = generator.Next(0, sizeTolerance)
+        frm.Top += tolerance : frm.Left += tolerance : frm.Width += sizeTolerance : frm.Height += sizeTolerance
 
         'Generate colors
         tolerance = General.Default("Element_Position_Tolerance") : tolerance = generator.Next(-1 * tolerance, tolerance)
-        c = General.Default("Colour_Tolerance") : c = generator.Next(-1 * c, c)
         frm.BackColor = GetColour(Settings, "Form_Background")
 
         'Determine font size and other settings...
         font = Settings.Item("Font")
         ' Fonts above 13 are snapped to 14.25 and those above 11 to 12. Smaller fonts are kept as
-        ' loaded. Set t (buttons), e (combo and text boxes) and c (labels) to heights that fit the
-        ' chosen font.
+        ' loaded. Set heights for buttons, boxes and labels that fit the chosen font.
         If font.Size > 13 Then
             font = New Font(font.Name, 14.25, FontStyle.Regular)
-            t = 45 : e = 30 : c = 30
+            buttonHeight = 45 : boxHeight = 30 : labelHeight = 30
         ElseIf font.Size > 11 Then
             font = New Font(font.Name, 12, FontStyle.Regular)
-            t = 35 : e = 30 : c = 30
+            buttonHeight = 35 : boxHeight = 30 : labelHeight = 30
         Else
-            t = 30 : e = 25 : c = 25
+            buttonHeight = 30 : boxHeight = 25 : labelHeight = 25
         End If
 
         'Get controls...
@@ -89,7 +87,7 @@ Public Class Config
                 ' Buttons without text still get the font and offset, but their colours and height
                 ' are left alone.
                 If XControl.Text = "" Then Continue For
-                XControl.ForeColor = GetColour(Settings, "Button_Foreground") : XControl.BackColor = GetColour(Settings, "Button_Background") : XControl.Height = t
+                XControl.ForeColor = GetColour(Settings, "Button_Foreground") : XControl.BackColor = GetColour(Settings, "Button_Background") : XControl.Height = buttonHeight
             ElseIf TypeOf XControl Is CheckBox Or TypeOf XControl Is RadioButton Then
                 XControl.ForeColor = GetColour(Settings, "Label_Foreground")
             ElseIf TypeOf XControl Is Label Then
@@ -98,14 +96,14 @@ Public Class Config
                 Else
                     XControl.ForeColor = GetColour(Settings, "Label_Foreground")
                 End If
-                XControl.Height = c
+                XControl.Height = labelHeight
             ElseIf TypeOf XControl Is ComboBox Then
-                XControl.ForeColor = GetColour(Settings, "Combo_Box_Foreground") : XControl.BackColor = GetColour(Settings, "Combo_Box_Background") : XControl.Height = e
+                XControl.ForeColor = GetColour(Settings, "Combo_Box_Foreground") : XControl.BackColor = GetColour(Settings, "Combo_Box_Background") : XControl.Height = boxHeight
             ElseIf TypeOf XControl Is TextBox Then
                 Dim fieldbox As TextBox = XControl
-                fieldbox.ForeColor = GetColour(Settings, "Textbox_Foreground") : fieldbox.BackColor = GetColour(Settings, "Textbox_Background") : fieldbox.Height = e
-                ' A multiline box is twice the single-line height, for example 60 when e is 30.
-                If fieldbox.Multiline Then fieldbox.Height += e
+                fieldbox.ForeColor = GetColour(Settings, "Textbox_Foreground") : fieldbox.BackColor = GetColour(Settings, "Textbox_Background") : fieldbox.Height = boxHeight
+                ' A multiline box is twice the single-line height, e.g. 60 when boxHeight is 30.
+                If fieldbox.Multiline Then fieldbox.Height += boxHeight
             ElseIf TypeOf XControl Is DataGridView Then
                 Dim TableView As DataGridView = XControl
                 TableView.GridColor = GetColour(Settings, "Table_Grid")

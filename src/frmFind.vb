@@ -22,9 +22,9 @@ Public Class frmFind
     Private DefaultFormSize As Size
     Private DefaultDataGridSize As Size
 
-    Public Sub New(ByVal m As frmMain)
+    Public Sub New(ByVal mainForm As frmMain)
         Call InitializeComponent()
-        Main = m
+        Main = mainForm
 
         'Set timer interval to 100 milliseconds
         Timer1.Interval = 100
@@ -280,8 +280,8 @@ Public Class frmFind
         ' With MultiSelect off and full-row selection, the first selected cell gives the chosen
         ' row, read through its bound item so a sorted grid opens the row shown. An empty
         ' selection does nothing.
-        For Each row As DataGridViewCell In DataGridView1.SelectedCells
-            Main.PopulateTabs(CType(DataGridView1.Rows(row.RowIndex).DataBoundItem, DataRowView).Row)
+        For Each cell As DataGridViewCell In DataGridView1.SelectedCells
+            Main.PopulateTabs(CType(DataGridView1.Rows(cell.RowIndex).DataBoundItem, DataRowView).Row)
             Me.Close()
             Exit Sub
         Next

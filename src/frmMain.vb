@@ -23,13 +23,13 @@ Public Class frmMain
 #End Region
 
 #Region "Constructor"
-    Public Sub New(ByVal l As frmLogIn, ByVal u As String)
+    Public Sub New(ByVal logInForm As frmLogIn, ByVal userName As String)
         ' This call is required by the Windows Form Designer.
         Me.InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
-        Me.LogIn = l
-        Me.User = u
+        Me.LogIn = logInForm
+        Me.User = userName
         Me.DateFormat = General.Default.Date_Format
         Me.Text &= " - " & Me.User & " - " & Today.ToString(Me.DateFormat)
 
@@ -149,11 +149,11 @@ Public Class frmMain
 
         Dim i As Integer = 0
         Dim Key As String = ""
-        For Each str As String In Labels
+        For Each labelText As String In Labels
             i += 1
             Key = "Label_" & i.ToString()
             If Me.TabPage1.Controls.ContainsKey(Key) Then
-                Me.TabPage1.Controls.Item(Key).Text = str
+                Me.TabPage1.Controls.Item(Key).Text = labelText
             End If
         Next
 
@@ -269,22 +269,22 @@ Public Class frmMain
         col.Visible = False
         Me.DataGridView1.Columns.Add(col)
 
-        Dim ty As New DataGridViewImageColumn()
-        ty.Name = "Type"
-        ty.HeaderText = ty.Name
+        Dim typeColumn As New DataGridViewImageColumn()
+        typeColumn.Name = "Type"
+        typeColumn.HeaderText = typeColumn.Name
         ' Without this an empty image cell would paint the default missing-image glyph.
-        ty.DefaultCellStyle.NullValue = Nothing
-        Me.DataGridView1.Columns.Add(ty)
+        typeColumn.DefaultCellStyle.NullValue = Nothing
+        Me.DataGridView1.Columns.Add(typeColumn)
 
-        Dim f As Font = Main.Default("Font")
+        Dim font As Font = Main.Default("Font")
         ' Each set of weights sums to 100. Larger fonts widen Agent and Date at the expense of
         ' Note.
-        If f.Size > 13 Then
+        If font.Size > 13 Then
             Me.DataGridView1.Columns.Item("Agent").FillWeight = 30
             Me.DataGridView1.Columns.Item("Date").FillWeight = 20
             Me.DataGridView1.Columns.Item("Note").FillWeight = 42
             Me.DataGridView1.Columns.Item("Type").FillWeight = 8
-        ElseIf f.Size > 11 Then
+        ElseIf font.Size > 11 Then
             Me.DataGridView1.Columns.Item("Agent").FillWeight = 25
             Me.DataGridView1.Columns.Item("Date").FillWeight = 15
             Me.DataGridView1.Columns.Item("Note").FillWeight = 52
@@ -325,7 +325,7 @@ Public Class frmMain
         Dim ThisType As String = ""
         Dim NoteTypes As String() = {"Information", "Action", "Warning"}
 
-        Dim d As Date = Date.Today
+        Dim NoteDate As Date = Date.Today
         For Each dr As DataRow In dt.Rows
             ' Consecutive rows from the same Player merge into one note. A row is only emitted
             ' when the Player changes.
@@ -341,11 +341,11 @@ Public Class frmMain
                 ThisType = NoteTypes(Rand.Next(0, NoteTypes.Length))
                 ' Gives -7 to -1, so each note is 1 to 7 days older than the one before. Starting
                 ' today, rolls of -3 and -5 date the first two notes 3 and 8 days ago.
-                d = d.AddDays(Rand.Next(-7, 0))
+                NoteDate = NoteDate.AddDays(Rand.Next(-7, 0))
                 ' Arguments follow column order Agent, Date, Note, Hidden, Type. The note type
                 ' goes into the hidden column and the image cell stays empty until CellFormatting
                 ' fills it.
-                Me.DataGridView1.Rows.Add(ThisAgent, d.ToString(DateFormat), ThisNote, ThisType, Nothing)
+                Me.DataGridView1.Rows.Add(ThisAgent, NoteDate.ToString(DateFormat), ThisNote, ThisType, Nothing)
                 ThisAgent = dr.Item("Player").ToString().Trim()
                 ThisNote = dr.Item("Text").ToString().Trim()
             End If
@@ -353,8 +353,8 @@ Public Class frmMain
 
         ' add the last note, with its own type and an older date
         ThisType = NoteTypes(Rand.Next(0, NoteTypes.Length))
-        d = d.AddDays(Rand.Next(-7, 0))
-        Me.DataGridView1.Rows.Add(ThisAgent, d.ToString(DateFormat), ThisNote, ThisType, Nothing)
+        NoteDate = NoteDate.AddDays(Rand.Next(-7, 0))
+        Me.DataGridView1.Rows.Add(ThisAgent, NoteDate.ToString(DateFormat), ThisNote, ThisType, Nothing)
 
         Me.DataGridView1.Visible = True
 

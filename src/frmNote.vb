@@ -16,9 +16,9 @@ Public Class frmNote
     ''' <summary>
     ''' Adds a note by the user who logged in.
     ''' </summary>
-    Public Sub New(ByVal m As frmMain)
+    Public Sub New(ByVal mainForm As frmMain)
         Call InitializeComponent()
-        Main = m
+        Main = mainForm
 
         'Set timer interval to 100 milliseconds
         Timer1.Interval = 100
@@ -39,8 +39,8 @@ Public Class frmNote
     ''' <summary>
     ''' Shows a note from the grid, read only.
     ''' </summary>
-    Public Sub New(ByVal m As frmMain, ByVal agent As String, ByVal type As String, ByVal noteText As String)
-        Me.New(m)
+    Public Sub New(ByVal mainForm As frmMain, ByVal agent As String, ByVal type As String, ByVal noteText As String)
+        Me.New(mainForm)
         txtAgent.Text = agent
         cboType.SelectedItem = type
         txtNote.Text = noteText
